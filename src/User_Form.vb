@@ -21,8 +21,8 @@ Public Class User_Form
     Dim clr_str As String
     Dim str_text As String
     Private Sub btn_Change_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Change.Click
-        ' Each line is cut at its CR and the rest starts after its LF, so the text must end with a
-        ' line break.
+        ' Each line is cut at its LF, less a CR before it, and the rest starts after the LF, so the
+        ' text must end with a line break.
         If 0 < tbx_input.Text.Length And tbx_input.Text.Length <> tbx_input.Text.LastIndexOf(vbLf) + 1 Then
             tbx_input.Text &= vbCrLf
         End If
@@ -63,7 +63,7 @@ Public Class User_Form
                 ' code is used instead.
                 clr_str = Mid(cod_idx(cbx_To.SelectedIndex), 5, 6)
             End If
-            tbx_output.Text = tbx_output.Text & "<span style=""color:#" & clr_str & """>" & Mid(str_text, 1, str_text.IndexOf(vbCr)) & "</span>" & vbCrLf
+            tbx_output.Text = tbx_output.Text & "<span style=""color:#" & clr_str & """>" & Mid(str_text, 1, str_text.IndexOf(vbLf)).TrimEnd(vbCr) & "</span>" & vbCrLf
             ' Mid is 1-based: +1 converts the index and +1 more skips the LF.
             str_text = Mid(str_text, str_text.IndexOf(vbLf) + 2, str_text.Length)
         Loop
@@ -84,9 +84,9 @@ Public Class User_Form
         Next
         cbx_From.SelectedIndex = 0
         cbx_To.SelectedIndex = 0
-        cbx_From.ForeColor = Color.FromArgb(&HFFFFFF)
+        cbx_From.ForeColor = Color.White
         cbx_From.BackColor = Color.FromArgb(CInt(Val(cod_idx(cbx_From.SelectedIndex))))
-        cbx_To.ForeColor = Color.FromArgb(&HFFFFFF)
+        cbx_To.ForeColor = Color.White
         cbx_To.BackColor = Color.FromArgb(CInt(Val(cod_idx(cbx_To.SelectedIndex))))
     End Sub
 
