@@ -42,11 +42,12 @@ Public Class User_Form
         ed_red = Val("&h" & Mid(cod_idx(cbx_To.SelectedIndex), 5, 2))
         ed_grn = Val("&h" & Mid(cod_idx(cbx_To.SelectedIndex), 7, 2))
         ed_blu = Val("&h" & Mid(cod_idx(cbx_To.SelectedIndex), 9, 2))
-        ' A True comparison is -1, so subtracting it adds 1 when the quotient leaves a remainder:
-        ' black to blue over 4 lines gives 255/3 = 85, 85 Mod 3 = 1, step 86.
-        step_b = (ed_blu - st_blu) / cnt_lf - ((ed_blu - st_blu) / cnt_lf Mod cnt_lf > 0)
-        step_g = (ed_grn - st_grn) / cnt_lf - ((ed_grn - st_grn) / cnt_lf Mod cnt_lf > 0)
-        step_r = (ed_red - st_red) / cnt_lf - ((ed_red - st_red) / cnt_lf Mod cnt_lf > 0)
+        ' A True comparison is -1, so subtracting it adds 1 when the quotient leaves a remainder and
+        ' the line before the last, stepped with it, stays within the end colour: black to blue over
+        ' 4 lines gives 255/3 = 85, 85 Mod 3 = 1, step 86; over 18 lines the step stays 255/17 = 15.
+        step_b = (ed_blu - st_blu) / cnt_lf - ((ed_blu - st_blu) / cnt_lf Mod cnt_lf > 0 And st_blu + ((ed_blu - st_blu) / cnt_lf + 1) * (cnt_lf - 1) <= ed_blu)
+        step_g = (ed_grn - st_grn) / cnt_lf - ((ed_grn - st_grn) / cnt_lf Mod cnt_lf > 0 And st_grn + ((ed_grn - st_grn) / cnt_lf + 1) * (cnt_lf - 1) <= ed_grn)
+        step_r = (ed_red - st_red) / cnt_lf - ((ed_red - st_red) / cnt_lf Mod cnt_lf > 0 And st_red + ((ed_red - st_red) / cnt_lf + 1) * (cnt_lf - 1) <= ed_red)
         clr_str = cod_idx(cbx_From.SelectedIndex)
         tbx_output.Text = ""
         idx_st = 1

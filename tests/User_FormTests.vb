@@ -70,6 +70,9 @@ Public Class User_FormTests
                 "<span style=""color:#FF8080"">b</span>" & vbCrLf &
                 "<span style=""color:#FF0000"">c</span>" & vbCrLf,
                 Make(form, "a" & vbCrLf & "b" & vbCrLf & "c", 7, 4))
+            ' Black to blue over 18 lines: the line before the last stays below FF, not wrapped to 00.
+            Dim lines = Make(form, String.Join(vbLf, Enumerable.Range(1, 18)), 0, 1).Split({vbCrLf}, StringSplitOptions.None)
+            Assert.Equal("<span style=""color:#0000F0"">17</span>", lines(16))
         End Using
     End Sub
 
