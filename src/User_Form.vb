@@ -5,10 +5,7 @@ Public Class User_Form
     ''' </summary>
     Dim col_idx(7) As String
     Dim cod_idx(7)
-    Dim idx_st As Double
-    Dim idx_stw As Double
     Dim cnt_lf As Double
-    Dim txt_len As Double
     Dim st_blu As Double
     Dim st_grn As Double
     Dim st_red As Double
@@ -26,9 +23,6 @@ Public Class User_Form
         If 0 < tbx_input.Text.Length And tbx_input.Text.Length <> tbx_input.Text.LastIndexOf(vbLf) + 1 Then
             tbx_input.Text &= vbCrLf
         End If
-        idx_st = 1
-        cnt_lf = 0
-        txt_len = tbx_input.Text.Length
         cnt_lf = UBound(tbx_input.Text.Split(vbLf))
         If cnt_lf = 0 Then Exit Sub
         ' cnt_lf becomes the number of steps between the first and last line.
@@ -48,10 +42,7 @@ Public Class User_Form
         step_b = (ed_blu - st_blu) / cnt_lf - ((ed_blu - st_blu) / cnt_lf Mod cnt_lf > 0 And st_blu + ((ed_blu - st_blu) / cnt_lf + 1) * (cnt_lf - 1) <= ed_blu)
         step_g = (ed_grn - st_grn) / cnt_lf - ((ed_grn - st_grn) / cnt_lf Mod cnt_lf > 0 And st_grn + ((ed_grn - st_grn) / cnt_lf + 1) * (cnt_lf - 1) <= ed_grn)
         step_r = (ed_red - st_red) / cnt_lf - ((ed_red - st_red) / cnt_lf Mod cnt_lf > 0 And st_red + ((ed_red - st_red) / cnt_lf + 1) * (cnt_lf - 1) <= ed_red)
-        clr_str = cod_idx(cbx_From.SelectedIndex)
         tbx_output.Text = ""
-        idx_st = 1
-        idx_stw = idx_st
         str_text = tbx_input.Text
         Do While str_text <> ""
             ' Pads each channel to two hex digits, so 5 becomes "05".
